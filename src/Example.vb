@@ -1,0 +1,11 @@
+Module Example
+    ''' <summary>
+    ''' Visual style and text rendering settings must come before Form8 is created.
+    ''' </summary>
+    Sub Main()
+        Application.EnableVisualStyles()
+        Application.SetCompatibleTextRenderingDefault(False)
+        Application.Run(New Form8())
+
+    End Sub
+End Module
