@@ -5,7 +5,9 @@ Module Example
     Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
-        Application.Run(New Form8())
+        AboutBox1.ShowDialog()
+        Form13.ShowDialog()
+        Application.Run(Form8)
 
     End Sub
 End Module

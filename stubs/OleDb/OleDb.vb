@@ -1,0 +1,57 @@
+' Stand-in for the Jet OLE DB provider, which Mono does not implement: just the members that
+' Form8 calls, handing the work to SQLite (Mono.Data.Sqlite) on the file that Data Source names.
+Imports System.Text.RegularExpressions
+Imports Mono.Data.Sqlite
+
+Namespace System.Data.OleDb
+
+    Public Class OleDbConnection
+        Friend ReadOnly Connection As SqliteConnection
+
+        Public Sub New(ByVal connectionString As String)
+            Dim source As Match = Regex.Match(connectionString, "Data Source=([^;]*)", RegexOptions.IgnoreCase)
+            Connection = New SqliteConnection("Data Source=" & source.Groups(1).Value)
+        End Sub
+
+        Public Sub Open()
+            Connection.Open()
+        End Sub
+    End Class
+
+    Public Class OleDbCommand
+        Private ReadOnly sql As String
+        Private ReadOnly connection As OleDbConnection
+
+        Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
+            Me.sql = sql
+            Me.connection = connection
+        End Sub
+
+        ''' <summary>
+        ''' Jet takes a table named by digits alone (FROM 5); SQLite only quoted, so such a name is quoted.
+        ''' </summary>
+        Public Function ExecuteReader() As OleDbDataReader
+            Dim command As New SqliteCommand(Regex.Replace(sql, "\bFROM\s+(\d+)\b", "FROM ""$1""", RegexOptions.IgnoreCase), connection.Connection)
+            Return New OleDbDataReader(command.ExecuteReader())
+        End Function
+    End Class
+
+    Public Class OleDbDataReader
+        Private ReadOnly reader As SqliteDataReader
+
+        Friend Sub New(ByVal reader As SqliteDataReader)
+            Me.reader = reader
+        End Sub
+
+        Public Function Read() As Boolean
+            Return reader.Read()
+        End Function
+
+        Default Public ReadOnly Property Item(ByVal name As String) As Object
+            Get
+                Return reader(name)
+            End Get
+        End Property
+    End Class
+
+End Namespace
