@@ -36,7 +36,7 @@ Public Class StartTests
               Function()
                   If Shown(Of Form8)() Is Nothing OrElse Shown(Of Form13)() IsNot Nothing Then Return False
                   english = labels()
-                  width = forms.Form8.Width
+                  width = forms.Form8.Width - forms.Form8.Button4.Left
                   With forms.MDIParent1
                       menus = String.Join(",", .FileMenu.Text, .StampaToolStripMenuItem.Text, .ToolsMenu.Text, .GuidaToolStripMenuItem.Text, .ExitToolStripMenuItem.Text, .Panel1.Visible)
                   End With
@@ -54,7 +54,7 @@ Public Class StartTests
 
         Assert.Equal("Italiano,English", items)
         Assert.Equal({"Eraab access", "Create new evaluation", "Language", "en"}, english)
-        Assert.Equal(forms.Form8.Button4.Left + 250, width)
+        Assert.Equal(250, width)
         Assert.Equal("&File,Print,&Tools,&Guide,E&xit,False", menus)
         Assert.Equal({"Accesso Eraab", "Crea nuova valutazione", "Lingua", "it"}, italian)
     End Sub
