@@ -25,7 +25,7 @@ Friend Module Driver
     ''' Starts a timer that runs the first step on each tick until it returns True, then the next.
     ''' A step still waiting after 20 seconds closes every form, so the test ends instead of hanging.
     ''' </summary>
-    Friend Function Steps(ParamArray todo() As Func(Of Boolean)) As Timer
+    Friend Sub Steps(ParamArray todo() As Func(Of Boolean))
         Dim queue As New Queue(Of Func(Of Boolean))(todo)
         Dim ticks As Integer
         Dim timer As New Timer With {.Interval = 100}
@@ -44,8 +44,7 @@ Friend Module Driver
                 If queue.Count = 0 Then timer.Stop()
             End Sub
         timer.Start()
-        Return timer
-    End Function
+    End Sub
 
     ''' <summary>The open, visible form of type T, or Nothing.</summary>
     Friend Function Shown(Of T As Form)() As T
@@ -58,8 +57,7 @@ Friend Module Driver
     End Sub
 
     ''' <summary>
-    ''' Answers Mono's file dialog: types fileName and presses Save or Open, confirming an overwrite,
-    ''' or presses Cancel when fileName is Nothing.
+    ''' Answers Mono's file dialog: types fileName and presses Save or Open, or presses Cancel when fileName is Nothing.
     ''' </summary>
     Friend Function AnswerFileDialog(fileName As String) As Func(Of Boolean)
         Return Function()
