@@ -182,8 +182,12 @@ Public Class Form8
                 End If
 
             End While
+            dr3.Close()
 
         End While
+        dr.Close()
+        cn.Close()
+        cn1.Close()
 
     End Sub
 

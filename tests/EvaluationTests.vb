@@ -5,6 +5,8 @@ Public Class EvaluationTests
     Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
     Private ReadOnly form As New Form8()
 
+    Private Declare Function readlink Lib "libc" (path As String, target As Byte(), size As Integer) As Integer
+
     Public Sub New()
         InstallProgramFiles()
         ReDim generale(103)
@@ -59,12 +61,15 @@ Public Class EvaluationTests
         Using connection As New SqliteConnection("Data Source=" & file)
             connection.Open()
             For Each row In {({"Fp8-1-1", 1}), ({"Fp9-12-1", 1}), ({"Fp8-2-1", 2}), ({"Fp9-27-1", 2}), ({"Fp7-3-1", 3})}
-                Dim insert As New SqliteCommand("INSERT INTO attiva (sender, cicloc, selezione) VALUES (@sender, @cicloc, 1)", connection)
-                insert.Parameters.AddWithValue("@sender", row(0))
-                insert.Parameters.AddWithValue("@cicloc", row(1))
-                insert.ExecuteNonQuery()
+                Using insert As New SqliteCommand("INSERT INTO attiva (sender, cicloc, selezione) VALUES (@sender, @cicloc, 1)", connection)
+                    insert.Parameters.AddWithValue("@sender", row(0))
+                    insert.Parameters.AddWithValue("@cicloc", row(1))
+                    insert.ExecuteNonQuery()
+                End Using
             Next
-            Call New SqliteCommand("INSERT INTO ""5"" (id) VALUES (1), (2)", connection).ExecuteNonQuery()
+            Using insert As New SqliteCommand("INSERT INTO ""5"" (id) VALUES (1), (2)", connection)
+                insert.ExecuteNonQuery()
+            End Using
         End Using
         For Each flags In {ocrasi, sindexsi, halsi, rulasi, nioshattivo, attiva}
             Array.Clear(flags, 0, flags.Length)
@@ -79,5 +84,10 @@ Public Class EvaluationTests
         Assert.Equal(1, apertura)
         Assert.Equal(file, nomefera)
         Assert.True(form.IsDisposed)
+        ' Both readers and both connections are closed, so the process holds the file no more.
+        Assert.DoesNotContain(file, Directory.GetFiles("/proc/self/fd").Select(Function(fd)
+                                                                                  Dim target(4095) As Byte
+                                                                                  Return Text.Encoding.UTF8.GetString(target, 0, Math.Max(0, readlink(fd, target, target.Length)))
+                                                                              End Function))
     End Sub
 End Class

@@ -16,6 +16,10 @@ Namespace System.Data.OleDb
         Public Sub Open()
             Connection.Open()
         End Sub
+
+        Public Sub Close()
+            Connection.Close()
+        End Sub
     End Class
 
     Public Class OleDbCommand
@@ -32,20 +36,28 @@ Namespace System.Data.OleDb
         ''' </summary>
         Public Function ExecuteReader() As OleDbDataReader
             Dim command As New SqliteCommand(Regex.Replace(sql, "\bFROM\s+(\d+)\b", "FROM ""$1""", RegexOptions.IgnoreCase), connection.Connection)
-            Return New OleDbDataReader(command.ExecuteReader())
+            Return New OleDbDataReader(command)
         End Function
     End Class
 
     Public Class OleDbDataReader
+        Private ReadOnly command As SqliteCommand
         Private ReadOnly reader As SqliteDataReader
 
-        Friend Sub New(ByVal reader As SqliteDataReader)
-            Me.reader = reader
+        Friend Sub New(ByVal command As SqliteCommand)
+            Me.command = command
+            reader = command.ExecuteReader()
         End Sub
 
         Public Function Read() As Boolean
             Return reader.Read()
         End Function
+
+        ''' <summary>Also frees the command's statement, which else keeps the file open after the connection closes.</summary>
+        Public Sub Close()
+            reader.Close()
+            command.Dispose()
+        End Sub
 
         Default Public ReadOnly Property Item(ByVal name As String) As Object
             Get
