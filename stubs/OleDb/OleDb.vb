@@ -53,7 +53,7 @@ Namespace System.Data.OleDb
             Return reader.Read()
         End Function
 
-        ''' <summary>Also frees the command's statement, which else keeps the file open after the connection closes.</summary>
+        ''' <summary>Also frees the command's statement, which would otherwise keep the file open after the connection closes.</summary>
         Public Sub Close()
             reader.Close()
             command.Dispose()
