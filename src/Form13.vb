@@ -36,7 +36,7 @@ Public Class Form13
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
         Dim fs As FileStream
-        variabilelingua = lingua(ListBox1.SelectedIndex.ToString)
+        variabilelingua = lingua(ListBox1.SelectedIndex)
         ' STAMPA SU FILE LA LINGUA
         Dim nomef As String
         nomef = My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData & "\Lingua\setuplingue.txt"
