@@ -18,9 +18,9 @@ Public Class Form13
             miniriga = fIn.ReadLine()
 
             Try
-                ' At end of file miniriga is Nothing, so ToString throws, the empty Catch skips it
+                ' At end of file miniriga is Nothing, so Length throws, the empty Catch skips it
                 ' and the Until test ends the loop.
-                If miniriga.ToString.Length > 2 Then
+                If miniriga.Length > 2 Then
                     cont += 1
                     ' Each line is code-name; the code is stored and the name is shown.
                     x = miniriga.Split("-")
