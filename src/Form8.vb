@@ -71,9 +71,7 @@ Public Class Form8
 
         If fd.ShowDialog(Me) = DialogResult.OK Then
 
-            Dim fileaperto As String
-            fileaperto = fd.FileName
-            nomefera = fileaperto
+            nomefera = fd.FileName
             ' 1 marks an opened file, while the 0 set above marks a new one.
             apertura = 1
             caricad()
