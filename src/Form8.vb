@@ -95,10 +95,8 @@ Public Class Form8
         cn1 = New OleDbConnection( _
         condi)
         cn1.Open()
-        Dim sql As String
         Dim cm As OleDbCommand
         Dim cm3 As OleDbCommand
-        cm = New OleDbCommand(sql, cn1)
         Dim dr As OleDbDataReader
         Dim dr3 As OleDbDataReader
         cm = New OleDbCommand("SELECT * FROM 5 order by id asc", cn1)
