@@ -102,7 +102,7 @@ Public Class Form8
         cm = New OleDbCommand("SELECT * FROM 5 order by id asc", cn1)
         dr = cm.ExecuteReader()
         cn.Open()
-        Dim file1 As Object
+        Dim parti As Object
         Dim sender As Object
         Dim cicloc As Object
         Dim selezione As Object
@@ -118,15 +118,15 @@ Public Class Form8
                 selezione = dr3("selezione")
                 ' For example "Fp9-12-1" splits into "Fp9", "12" and "1", which sets
                 ' nioshattivo(cicloc) and attiva(9, "12").
-                file1 = Split(sender, "-")
+                parti = Split(sender, "-")
 
-                If file1(0) = "Fp8" Then
+                If parti(0) = "Fp8" Then
                     If sender = "Fp8-1-1" Then
                         ocrasi(cicloc) = 1
                         sindexsi(cicloc) = 1
 
                         halsi(cicloc) = 1
-                        attiva(8, file1(1)) = 1
+                        attiva(8, parti(1)) = 1
                     End If
 
                     If sender = "Fp8-2-1" Then
@@ -134,23 +134,23 @@ Public Class Form8
                         sindexsi(cicloc) = 1
                         halsi(cicloc) = 1
                         rulasi(cicloc) = 1
-                        attiva(8, file1(1)) = 1
+                        attiva(8, parti(1)) = 1
                     End If
 
                 End If
 
-                If file1(0) = "Fp9" Then
+                If parti(0) = "Fp9" Then
                     If sender = "Fp9-12-1" Then
                         nioshattivo(cicloc) = 1
 
-                        attiva(9, file1(1)) = 1
+                        attiva(9, parti(1)) = 1
                     End If
                     If sender = "Fp9-27-1" Then
                         ocrasi(cicloc) = 1
                         sindexsi(cicloc) = 1
                         halsi(cicloc) = 1
 
-                        attiva(9, file1(1)) = 1
+                        attiva(9, parti(1)) = 1
                     End If
 
                     If sender = "Fp9-29-1" Then
@@ -159,21 +159,21 @@ Public Class Form8
                         halsi(cicloc) = 1
 
 
-                        attiva(9, file1(1)) = 1
+                        attiva(9, parti(1)) = 1
                     End If
                     If sender = "Fp9-34-1" Then
                         ocrasi(cicloc) = 1
                         sindexsi(cicloc) = 1
                         halsi(cicloc) = 1
 
-                        attiva(9, file1(1)) = 1
+                        attiva(9, parti(1)) = 1
                     End If
                     If sender = "Fp9-35-1" Then
                         ocrasi(cicloc) = 1
                         sindexsi(cicloc) = 1
                         halsi(cicloc) = 1
 
-                        attiva(9, file1(1)) = 1
+                        attiva(9, parti(1)) = 1
                     End If
                 End If
 
